@@ -185,7 +185,7 @@ ErrorHandler:
 
 	End Sub
 
-	Private Sub UserControl_Terminate()
+	Private Sub UserControl_Terminate() Handles Me.Disposed
 		m_helpTexts = Nothing
 		m_langStrings = Nothing
 		m_host = Nothing
@@ -511,7 +511,7 @@ ErrHandler:
         HandleMouseMove(chkBCCWarning.Name)
     End Sub
 
-    Private Sub txtBCCWarning_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub txtBCCWarning_MouseMove(eventSender As Object, eventArgs As MouseEventArgs) Handles txtBCCWarningPrompt.MouseMove
         HandleMouseMove(txtBCCWarningPrompt.Name)
     End Sub
 
@@ -531,7 +531,7 @@ ErrHandler:
         HandleMouseMove(chkMultipleRecipients.Name)
     End Sub
 
-    Private Sub frmSettings_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frmSettings_MouseMove(eventSender As Object, eventArgs As MouseEventArgs) Handles frmSettings.MouseMove
         HandleMouseMove(frmSettings.Name)
     End Sub
 
