@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Appends messages to a section's log file in the user's application-data folder.
 ''' </summary>

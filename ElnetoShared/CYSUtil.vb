@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Helpers that the modules' settings pages call unqualified.
 ''' </summary>

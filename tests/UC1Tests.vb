@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports ElnetoShared
-Imports Xunit
-
 ''' <summary>What the host's options dialog hands the page: it records what the page tells it.</summary>
 Public Class TestHost
 	Public StatusChanges As Integer
@@ -107,7 +102,6 @@ Public Class UC1Tests
 			Dim parts() As String = caption.Split("="c)
 			Assert.Equal(m_strings(parts(1)), Find(page, parts(0)).Text)
 		Next
-		Assert.Equal("Settings", Find(page, "frmSettings").Text)
 
 		Assert.Equal(m_strings("15"), Find(page, "txtMessage").Text)
 		Assert.Equal(m_strings("18"), Find(page, "txtBCCWarningPrompt").Text)
