@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class CExtendedMAPIProperties
 
-	Private Const PR_SMTP_ADDRESS As String = "http://schemas.microsoft.com/mapi/proptag/0x39FE001E"
+	Public Const PR_SMTP_ADDRESS As String = "http://schemas.microsoft.com/mapi/proptag/0x39FE001E"
 
 	''' <summary>
 	''' The current user's display name and SMTP address joined by ";", an empty part left out.

@@ -8,7 +8,7 @@ Module Program
 		Dim outlookApp As New Microsoft.Office.Interop.Outlook.Application
 		If args.Length > 0 Then outlookApp.Session.CurrentUser.Name = args(0)
 		If args.Length > 1 Then outlookApp.Session.CurrentUser.AddressEntry.PropertyAccessor.SetProperty( _
-			"http://schemas.microsoft.com/mapi/proptag/0x39FE001E", args(1))
+			ElnetoShared.CExtendedMAPIProperties.PR_SMTP_ADDRESS, args(1))
 		Application.Run(New HostForm(outlookApp))
 	End Sub
 

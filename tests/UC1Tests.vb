@@ -17,7 +17,6 @@ Public Class UC1Tests
 	Implements IDisposable
 
 	Private Const SECTION As String = "ReplyToAllMonitor"
-	Private Const PR_SMTP_ADDRESS As String = "http://schemas.microsoft.com/mapi/proptag/0x39FE001E"
 
 	Private ReadOnly m_forms As New List(Of Form)
 	Private ReadOnly m_strings As Dictionary(Of String, String)
@@ -120,7 +119,7 @@ Public Class UC1Tests
 		theHost.OutlookApplication.Session.CurrentUser.Name = "Jane Doe"
 		Assert.Equal("Jane Doe", Find(OpenPage(theHost), "txtSelfRemovalNames").Text)
 
-		theHost.OutlookApplication.Session.CurrentUser.AddressEntry.PropertyAccessor.SetProperty(PR_SMTP_ADDRESS, "jane@example.com")
+		theHost.OutlookApplication.Session.CurrentUser.AddressEntry.PropertyAccessor.SetProperty(CExtendedMAPIProperties.PR_SMTP_ADDRESS, "jane@example.com")
 		Dim page As Object = OpenPage(theHost)
 		Assert.Equal("Jane Doe;jane@example.com", Find(page, "txtSelfRemovalNames").Text)
 		AssertEnabled(page, True, "chkSelfRemovalEnabled", "txtSelfRemovalNames", "lblSelfRemovalInstructions")
