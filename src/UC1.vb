@@ -182,6 +182,7 @@ ErrorHandler:
 
 		YSUtil_MsgBox("Error occurred at line " & CStr(lErrLine) & ".  Reason: " & Err.Description, _
 						MsgBoxResult.Ok, "ReplyToAllMonitor.UserControl.Show")
+		m_initializing = False
 
 	End Sub
 
@@ -294,6 +295,9 @@ ErrHandler:
 
 		On Error GoTo ErrHandler
 
+		' A host may call this again to revert to the stored values; its Changed handlers must
+		' not count that as an edit.
+		m_initializing = True
 		m_displayRestartMessage = False
 
 		' wMark values are not in step order (1, 2, 20, 3, 5, 7, 9), so find a reported mark by
@@ -390,11 +394,13 @@ ErrHandler:
             lblMultipleRecipients.Enabled = True
         End If
 
+		m_initializing = False
 		Exit Sub
 
 ErrHandler:
 
         YSUtil_MsgBox("Error occurred at " & CStr(wMark) & ".  Reason: " & Err.Description, , "ReplyToAllMonitor.LoadValues")
+		m_initializing = False
 
 	End Sub
 
