@@ -517,7 +517,7 @@ ErrHandler:
         HandleMouseMove(chkBCCWarning.Name)
     End Sub
 
-    Private Sub txtBCCWarning_MouseMove(eventSender As Object, eventArgs As MouseEventArgs) Handles txtBCCWarningPrompt.MouseMove
+    Private Sub txtBCCWarningPrompt_MouseMove(eventSender As Object, eventArgs As MouseEventArgs) Handles txtBCCWarningPrompt.MouseMove
         HandleMouseMove(txtBCCWarningPrompt.Name)
     End Sub
 
