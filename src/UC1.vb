@@ -277,12 +277,12 @@ ErrHandler:
 		SaveSetting(YSUtil_GetAppTitle(), m_section, "MultipleRecipientsPrompt", txtMultipleRecipientsPrompt.Text)
 
 		'Tell the CModule not to initialize the values
-		SaveSetting(YSUtil_GetAppTitle(), m_section, "InitializeValuesWanted", CStr(0)) 'Don't initialize values when the module is instantiated
+		SaveSetting(YSUtil_GetAppTitle(), m_section, "InitializeValuesWanted", "0") 'Don't initialize values when the module is instantiated
 
 		' Language strings 12 and 13 are the notice text and its title. The flag is cleared either
 		' way, so the notice shows once per change.
 		If m_displayRestartMessage Then
-			MsgBox(YSUtil_GetHelpForControl(m_langStrings, CStr(12)), MsgBoxStyle.OkOnly, YSUtil_GetHelpForControl(m_langStrings, CStr(13)))
+			MsgBox(YSUtil_GetHelpForControl(m_langStrings, "12"), MsgBoxStyle.OkOnly, YSUtil_GetHelpForControl(m_langStrings, "13"))
 		End If
 		m_displayRestartMessage = False
 
@@ -304,7 +304,7 @@ ErrHandler:
 		' value.
 		Dim wMark As Short = 1
 
-		txtMessage.Text = GetSetting(YSUtil_GetAppTitle(), m_section, "Message", YSUtil_GetHelpForControl(m_langStrings, CStr(15)))
+		txtMessage.Text = GetSetting(YSUtil_GetAppTitle(), m_section, "Message", YSUtil_GetHelpForControl(m_langStrings, "15"))
 		wMark = 2
 
 		' Confirmation defaults to on when nothing is stored. The domain filter and both warnings
@@ -369,7 +369,7 @@ ErrHandler:
 		wMark = 7
 
 
-		txtBCCWarningPrompt.Text = GetSetting(YSUtil_GetAppTitle(), m_section, "BCCWarningPrompt", YSUtil_GetHelpForControl(m_langStrings, CStr(18)))
+		txtBCCWarningPrompt.Text = GetSetting(YSUtil_GetAppTitle(), m_section, "BCCWarningPrompt", YSUtil_GetHelpForControl(m_langStrings, "18"))
 		WriteToLog("LoadValues", "BCCWarningPrompt.Text: " & txtBCCWarningPrompt.Text)
 
 		chkBCCWarning.CheckState = GetSetting(YSUtil_GetAppTitle(), m_section, "BCCWarning", "0")
@@ -383,7 +383,7 @@ ErrHandler:
         End If
 
 		wMark = 9
-		txtMultipleRecipientsPrompt.Text = GetSetting(YSUtil_GetAppTitle(), m_section, "MultipleRecipientsPrompt", YSUtil_GetHelpForControl(m_langStrings, CStr(19)))
+		txtMultipleRecipientsPrompt.Text = GetSetting(YSUtil_GetAppTitle(), m_section, "MultipleRecipientsPrompt", YSUtil_GetHelpForControl(m_langStrings, "19"))
 
 		chkMultipleRecipients.CheckState = GetSetting(YSUtil_GetAppTitle(), m_section, "MultipleRecipients", "0")
 		If chkMultipleRecipients.CheckState = CheckState.Unchecked Then
@@ -453,17 +453,17 @@ ErrHandler:
 
 	Private Sub SetControlsWithLocalStrings()
 
-		frmSettings.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(1))
-		chkEnabled.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(3))
-		chkOutsideDomainsWanted.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(22))
-		chkSelfRemovalEnabled.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(6))
-		txtSelfRemovalNames.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(7))
-		lblMessage.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(9))
-		lblSelfRemovalInstructions.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(11))
-		chkBCCWarning.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(23))
-		chkMultipleRecipients.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(24))
-		lblMultipleRecipients.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(25))
-		lblBCCWarning.Text = YSUtil_GetHelpForControl(m_langStrings, CStr(26))
+		frmSettings.Text = YSUtil_GetHelpForControl(m_langStrings, "1")
+		chkEnabled.Text = YSUtil_GetHelpForControl(m_langStrings, "3")
+		chkOutsideDomainsWanted.Text = YSUtil_GetHelpForControl(m_langStrings, "22")
+		chkSelfRemovalEnabled.Text = YSUtil_GetHelpForControl(m_langStrings, "6")
+		txtSelfRemovalNames.Text = YSUtil_GetHelpForControl(m_langStrings, "7")
+		lblMessage.Text = YSUtil_GetHelpForControl(m_langStrings, "9")
+		lblSelfRemovalInstructions.Text = YSUtil_GetHelpForControl(m_langStrings, "11")
+		chkBCCWarning.Text = YSUtil_GetHelpForControl(m_langStrings, "23")
+		chkMultipleRecipients.Text = YSUtil_GetHelpForControl(m_langStrings, "24")
+		lblMultipleRecipients.Text = YSUtil_GetHelpForControl(m_langStrings, "25")
+		lblBCCWarning.Text = YSUtil_GetHelpForControl(m_langStrings, "26")
 	End Sub
 
 	Private Sub LoadHelpText()
@@ -472,19 +472,19 @@ ErrHandler:
 		' appear only once.
 		m_helpTexts = New Dictionary(Of String, String)
 
-		m_helpTexts.Add(frmSettings.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(0)))
-		m_helpTexts.Add(chkEnabled.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(2)))
-		m_helpTexts.Add(txtMessage.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(4)))
-		m_helpTexts.Add(chkSelfRemovalEnabled.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(5)))
-		m_helpTexts.Add(txtSelfRemovalNames.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(10)))
+		m_helpTexts.Add(frmSettings.Name, YSUtil_GetHelpForControl(m_langStrings, "0"))
+		m_helpTexts.Add(chkEnabled.Name, YSUtil_GetHelpForControl(m_langStrings, "2"))
+		m_helpTexts.Add(txtMessage.Name, YSUtil_GetHelpForControl(m_langStrings, "4"))
+		m_helpTexts.Add(chkSelfRemovalEnabled.Name, YSUtil_GetHelpForControl(m_langStrings, "5"))
+		m_helpTexts.Add(txtSelfRemovalNames.Name, YSUtil_GetHelpForControl(m_langStrings, "10"))
 		' The BCC checkbox, label and prompt share help string 20. The multiple-recipient trio
 		' shares 21.
-		m_helpTexts.Add(chkBCCWarning.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(20)))
-		m_helpTexts.Add(lblBCCWarning.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(20)))
-		m_helpTexts.Add(txtBCCWarningPrompt.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(20)))
-		m_helpTexts.Add(chkMultipleRecipients.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(21)))
-		m_helpTexts.Add(lblMultipleRecipients.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(21)))
-		m_helpTexts.Add(txtMultipleRecipientsPrompt.Name, YSUtil_GetHelpForControl(m_langStrings, CStr(21)))
+		m_helpTexts.Add(chkBCCWarning.Name, YSUtil_GetHelpForControl(m_langStrings, "20"))
+		m_helpTexts.Add(lblBCCWarning.Name, YSUtil_GetHelpForControl(m_langStrings, "20"))
+		m_helpTexts.Add(txtBCCWarningPrompt.Name, YSUtil_GetHelpForControl(m_langStrings, "20"))
+		m_helpTexts.Add(chkMultipleRecipients.Name, YSUtil_GetHelpForControl(m_langStrings, "21"))
+		m_helpTexts.Add(lblMultipleRecipients.Name, YSUtil_GetHelpForControl(m_langStrings, "21"))
+		m_helpTexts.Add(txtMultipleRecipientsPrompt.Name, YSUtil_GetHelpForControl(m_langStrings, "21"))
 
 	End Sub
 
