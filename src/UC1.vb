@@ -420,10 +420,8 @@ ErrHandler:
 
 	Private Sub RefreshErrorState()
 
-		Dim sHelp As String = ""
-
 		m_errorState = ""
-		HandleMouseMove(sHelp)
+		HandleMouseMove("")
 
 	End Sub
 
